@@ -149,7 +149,7 @@ Partial Friend Class Form1
 				' Stored so that the first tick does not send the same direction again.
 				gBefOutStbDir = 1
 			Else
-				wRet = Dio_SetStrobeDir(ghBoard, 1, 0)
+				wRet = Dio_SetStrobeDir(ghBoard, 0, 1)
 				If wRet = 0 Then
 					Call ErrProc("外部ストローブ信号変化設定")
 				End If

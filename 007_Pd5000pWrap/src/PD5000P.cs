@@ -31,6 +31,7 @@ namespace Pd5000pWrap {
         ID_PD5106P = 0xA0C7, /* PD5000P 型番:PD5106P(6U) SW No.0 あり */
         ID_PD5206P = 0xA0C8, /* PD5000P 型番:PD5206P(6U) SW No.0 あり */
         ID_PD5306P = 0xA0C9, /* PD5000P 型番:PD5306P(6U) SW No.0 あり */
+        PD5006P = ID_PD5006P, PD5106P = ID_PD5106P, PD5206P = ID_PD5206P, PD5306P = ID_PD5306P
     };
 
     /// <summary>
@@ -61,13 +62,13 @@ namespace Pd5000pWrap {
     };
 
     public enum TIMER : uint {
-        TIMER0 = 0, TIMER1, TIMER2, TIMER3
+        TIMER0 = 0, TIMER1, TIMER2, TIMER3, TIMER_0 = TIMER0, TIMER_1 = TIMER1, TMR1 = TIMER1
     };
     public enum TSCALE : uint {
-        MICRO = 0, MILLI
+        MICRO = 0, MILLI, US = MICRO, MS = MILLI, TSCALE_MS = MILLI
     };
     public enum EDGE_TRG : uint {
-        EDGE_P = 0, EDGE_M       // タイミング信号の立ち上がり, タイミング信号の立ち下がり
+        EDGE_P = 0, EDGE_M, RISING = EDGE_P, FALLING = EDGE_M       // タイミング信号の立ち上がり, タイミング信号の立ち下がり
     };
     /// <summary>
     /// RUN_SINGLE and STOP share 0 and RUN_CYCLE and STOP_CYCLE share 1, so the driver cannot tell
@@ -78,7 +79,7 @@ namespace Pd5000pWrap {
         /// <summary>
         /// SW OPEN
         /// </summary>
-        RUN_SINGLE = 0, STOP = 0,
+        RUN_SINGLE = 0, STOP = 0, TMODE_SINGLE = RUN_SINGLE, ONEPULSE = RUN_SINGLE,
         /// <summary>
         /// SW CLOSE
         /// </summary>
@@ -96,7 +97,7 @@ namespace Pd5000pWrap {
     /// <summary>
     /// Passed as a 32-bit value of 0 or 1 rather than a marshalled bool.
     /// </summary>
-    public enum ENABLED : uint { FALSE = 0, TRUE = 1 };
+    public enum ENABLED : uint { FALSE = 0, TRUE = 1, DISABLE = FALSE, SML_DISABLED = FALSE, SML_ENABLED = TRUE };
 #endregion 
 
     #region (3) 関数の定義
@@ -113,7 +114,7 @@ namespace Pd5000pWrap {
         /// handle is the first argument of every other call.
         /// </summary>
         [ DllImport( "Nv_PiDio.dll" ) ]
-        public static extern bool Dio_Open( DEV DeviceID, ushort SwitchNo, bool IntrptFlg, out int hBoard );
+        public static extern bool Dio_Open( DEV DeviceID, ushort SwitchNo, bool IntrptFlg, ref int hBoard );
 
         // スレッド・メッセージの登録
         public delegate void UserThread( int lParam );
@@ -171,7 +172,7 @@ namespace Pd5000pWrap {
         [ DllImport( "Nv_PiDio.dll" ) ]
         public static extern bool Dio_GetFilterTime( int hBoard, out FILTER Filter1, out FILTER Filter2, out FILTER Filter3 );
         [ DllImport( "Nv_PiDio.dll" ) ]
-        public static extern bool Dio_GetTimer( int hBoard, TIMER TimerNo, out uint TimerValue, out TSCALE pUnit );
+        public static extern bool Dio_GetTimer( int hBoard, TIMER TimerNo, ref uint TimerValue, ref TSCALE pUnit );
         [ DllImport( "Nv_PiDio.dll" ) ]
         public static extern bool Dio_GetInTransitionMode( int hBoard, out uint RdData1, out uint RdData2 );
         [ DllImport( "Nv_PiDio.dll" ) ]
@@ -274,13 +275,13 @@ namespace Pd5000pWrap {
         }
 
         [ DllImport( "Nv_PiDio.dll" ) ]
-        public static extern bool Dio_ReadIntrpt( int hBoard, out uint pIntrptData );
+        public static extern bool Dio_ReadIntrpt( int hBoard, ref uint pIntrptData );
         [ DllImport( "Nv_PiDio.dll" ) ]
-        public static extern bool Dio_ReadInTransition( int hBoard, out uint pInTransiData1, out uint pInTransiData2 );
+        public static extern bool Dio_ReadInTransition( int hBoard, ref uint pInTransiData1, ref uint pInTransiData2 );
         [ DllImport( "Nv_PiDio.dll" ) ]
         public static extern bool Dio_ReadLatch( int hBoard, out uint pLatchData1, out uint pLatchData2 );
         [ DllImport( "Nv_PiDio.dll" ) ]
-        public static extern bool Dio_ReadCurrentTimer( int hBoard, TIMER TimerNo, out uint pTimerValue, out uint pUnit );
+        public static extern bool Dio_ReadCurrentTimer( int hBoard, TIMER TimerNo, ref uint pTimerValue, ref uint pUnit );
         [ DllImport( "Nv_PiDio.dll" ) ]
         public static extern bool Dio_StartTimer( int hBoard, TIMER TimerNo, TMODE Mode );
         [ DllImport( "Nv_PiDio.dll" ) ]
