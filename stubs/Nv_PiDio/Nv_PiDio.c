@@ -419,6 +419,15 @@ int Dio_SetStrobeDir(int hBoard, int Instb, int Otstb)
     return leave(1);
 }
 
+/* Not called by the programs; the tests read back what Dio_SetStrobeDir kept. */
+int Dio_GetStrobeDir(int hBoard, int *Instb, int *Otstb)
+{
+    BOARD(hBoard);
+    *Instb = b->instb;
+    *Otstb = b->otstb;
+    return leave(1);
+}
+
 int Dio_SetSmlOutStbCmd(int hBoard, int Enabled)
 {
     BOARD(hBoard);
