@@ -108,12 +108,18 @@ static void write_pins(const Board *b)
     rename(tmp, path);
 }
 
-static void drive_outputs(Board *b)
+/* Drives the output signals with values, the bits of input signals low; rewrites .out on a change. */
+static void set_pins(Board *b, const uint8_t values[8])
 {
     uint8_t old[8];
     memcpy(old, b->out, 8);
-    for (int p = 0; p < 8; p++) b->out[p] = b->wrote[p] & (uint8_t)~input_mask(b, p);
+    for (int p = 0; p < 8; p++) b->out[p] = values[p] & (uint8_t)~input_mask(b, p);
     if (memcmp(old, b->out, 8)) write_pins(b);
+}
+
+static void drive_outputs(Board *b)
+{
+    set_pins(b, b->wrote);
 }
 
 /* What a read of port p gives: input levels (after input logic) and output pins. */
@@ -349,10 +355,7 @@ int Dio_SetIoDir(int hBoard, uint32_t WtData1, uint32_t WtData2)
 {
     BOARD(hBoard);
     set_bytes(b->iodir, WtData1, WtData2);
-    uint8_t old[8];
-    memcpy(old, b->out, 8);
-    for (int p = 0; p < 8; p++) b->out[p] &= (uint8_t)~input_mask(b, p);
-    if (memcmp(old, b->out, 8)) write_pins(b);
+    set_pins(b, b->out);
     return leave(1);
 }
 

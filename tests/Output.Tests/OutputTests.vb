@@ -9,11 +9,11 @@ Public Class OutputTests
         Return ui
     End Function
 
-    Private Shared Function Write8(ByVal ui As Screen, ByVal data1 As String, ByVal data2 As String) As String
+    Private Shared Function Write8(ByVal ui As Screen, ByVal data1 As String, ByVal data2 As String, Optional ByVal board As String = "PD5306P-0") As String
         ui.Form.Data_8Byte(0).Text = data1
         ui.Form.Data_8Byte(1).Text = data2
         Assert.Empty(ui.Click(ui.Form.Cmd_Out_8Byte))
-        Return Screen.Out("PD5306P-0")
+        Return Screen.Out(board)
     End Function
 
     <Fact>
@@ -30,10 +30,7 @@ Public Class OutputTests
                 Assert.Equal(model = 2, CBool(f.OptIoDir(1).Checked And f.OptIoDir(1).Enabled))
                 Assert.Equal(If(model = 1, 4, 0), CInt(f.CmbPortNo_1Byte.SelectedIndex))
                 Assert.Equal(If(model = 1, 32, 0), CInt(f.CmbSigNo_1Bit.SelectedIndex))
-                f.Data_8Byte(0).Text = "FFFFFFFF"
-                f.Data_8Byte(1).Text = "FFFFFFFF"
-                Assert.Empty(ui.Click(f.Cmd_Out_8Byte))
-                Assert.Equal(written(model), Screen.Out(names(model)))
+                Assert.Equal(written(model), Write8(ui, "FFFFFFFF", "FFFFFFFF", names(model)))
                 Assert.Empty(ui.Click(f.CmdClose))
                 Assert.Equal("クローズしました。", f.LblOpenStatus.Text)
                 Assert.Equal(Cleared, Screen.Out(names(model)))
