@@ -3,7 +3,7 @@
 # on an Xvfb screen of its own. Prints "tests: N passed, N failed"; fails when a test fails.
 set -euo pipefail
 cd "$(dirname "$0")"
-if [ -z "${DISPLAY:-}" ]; then exec xvfb-run -a -s "-screen 0 1024x768x24" bash "$0" "$@"; fi
+if [ -z "${DISPLAY:-}" ]; then exec xvfb-run -a -s "-screen 0 1024x768x24 -noreset" bash "$0" "$@"; fi
 gcc -shared -fPIC -O2 -o stubs/Nv_PiDio/libNv_PiDio.so stubs/Nv_PiDio/Nv_PiDio.c -lpthread -ldl
 dotnet build all.slnx -nologo -v q
 export LD_LIBRARY_PATH="$PWD/stubs/Nv_PiDio" NV_PIDIO_DIR="$(mktemp -d)"
