@@ -122,12 +122,14 @@ static void drive_outputs(Board *b)
     set_pins(b, b->wrote);
 }
 
-/* What a read of port p gives: input levels (after input logic) and output pins. */
-static uint8_t read_port(const Board *b, int p)
+/* What a read of each port gives, from one read of .in: input levels (after input logic) and output pins. */
+static void read_ports(const Board *b, uint8_t port[8])
 {
-    uint8_t level[8], in = input_mask(b, p);
-    read_levels(b, level);
-    return (uint8_t)(((level[p] ^ b->logic[p]) & in) | (b->out[p] & ~in));
+    read_levels(b, port);
+    for (int p = 0; p < 8; p++) {
+        uint8_t in = input_mask(b, p);
+        port[p] = (uint8_t)(((port[p] ^ b->logic[p]) & in) | (b->out[p] & ~in));
+    }
 }
 
 /* Sets the written value of port p, bits in mask only; the pins follow unless held. */
@@ -456,7 +458,9 @@ int Dio_In_1Bit(int hBoard, uint32_t SignalNo, uint32_t *ReadData)
 {
     BOARD(hBoard);
     if (SignalNo > 63) return leave(0);
-    *ReadData = (read_port(b, SignalNo / 8) >> (SignalNo % 8)) & 1;
+    uint8_t port[8];
+    read_ports(b, port);
+    *ReadData = (port[SignalNo / 8] >> (SignalNo % 8)) & 1;
     return leave(1);
 }
 
@@ -465,8 +469,10 @@ int Dio_In_nBit(int hBoard, uint32_t Cnt, const uint32_t *SignalNoArray, uint32_
     BOARD(hBoard);
     for (uint32_t i = 0; i < Cnt; i++)
         if (SignalNoArray[i] > 63) return leave(0);
+    uint8_t port[8];
+    read_ports(b, port);
     for (uint32_t i = 0; i < Cnt; i++)
-        RdDataArray[i] = (read_port(b, SignalNoArray[i] / 8) >> (SignalNoArray[i] % 8)) & 1;
+        RdDataArray[i] = (port[SignalNoArray[i] / 8] >> (SignalNoArray[i] % 8)) & 1;
     return leave(1);
 }
 
@@ -475,8 +481,10 @@ static int read_bytes(int hBoard, uint32_t PortNo, int n, uint32_t *ReadData)
 {
     BOARD(hBoard);
     if (PortNo + n > 8) return leave(0);
+    uint8_t port[8];
+    read_ports(b, port);
     uint32_t value = 0;
-    for (int i = 0; i < n; i++) value |= (uint32_t)read_port(b, PortNo + i) << (8 * i);
+    for (int i = 0; i < n; i++) value |= (uint32_t)port[PortNo + i] << (8 * i);
     *ReadData = value;
     return leave(1);
 }
@@ -495,7 +503,9 @@ int Dio_In_nByte(int hBoard, uint32_t Cnt, const uint32_t *PortNoArray, uint32_t
     BOARD(hBoard);
     for (uint32_t i = 0; i < Cnt; i++)
         if (PortNoArray[i] > 7) return leave(0);
-    for (uint32_t i = 0; i < Cnt; i++) RdDataArray[i] = read_port(b, PortNoArray[i]);
+    uint8_t port[8];
+    read_ports(b, port);
+    for (uint32_t i = 0; i < Cnt; i++) RdDataArray[i] = port[PortNoArray[i]];
     return leave(1);
 }
 
