@@ -2,15 +2,9 @@ Imports Xunit
 
 Public Class TimerInterruptTests
 
-    Private Shared Function Open() As Screen
-        Dim ui As New Screen("App")
-        Assert.Empty(ui.Click(ui.Form.CmdOpen))
-        Return ui
-    End Function
-
     <Fact>
     Public Sub OpenLocksTheBoardAndShowsTheTimerSettings()
-        Using ui As Screen = Open()
+        Using ui As Screen = Screen.Opened("App")
             Dim f As Object = ui.Form
             Assert.Equal("オープンしました。", f.LblOpenStatus.Text)
             Assert.False(f.CmBdName.Enabled)
@@ -22,7 +16,7 @@ Public Class TimerInterruptTests
 
     <Fact>
     Public Sub BothTimersCountDownAndEachInterrupts()
-        Using ui As Screen = Open()
+        Using ui As Screen = Screen.Opened("App")
             Dim f As Object = ui.Form
             ui.Click(f.Cmd_TimerStart0)
             ui.Click(f.Cmd_TimerStart1)
@@ -36,7 +30,7 @@ Public Class TimerInterruptTests
 
     <Fact>
     Public Sub CloseReleasesTheBoardAndItOpensAndRunsAgain()
-        Using ui As Screen = Open()
+        Using ui As Screen = Screen.Opened("App")
             Dim f As Object = ui.Form
             Assert.Empty(ui.Click(f.CmdClose))
             Assert.Equal("クローズしました。", f.LblOpenStatus.Text)

@@ -4,9 +4,7 @@ Public Class InputTests
 
     Private Shared Function Open(ByVal levels As String) As Screen
         Screen.SetIn("PD5306P-0", levels)
-        Dim ui As New Screen("Project1")
-        Assert.Empty(ui.Click(ui.Form.CmdOpen))
-        Return ui
+        Return Screen.Opened("Project1")
     End Function
 
     <Fact>

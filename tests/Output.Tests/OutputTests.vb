@@ -3,12 +3,6 @@ Imports Xunit
 Public Class OutputTests
     Private Const Cleared As String = "00 00 00 00 00 00 00 00"
 
-    Private Shared Function Open() As Screen
-        Dim ui As New Screen("Project1")
-        Assert.Empty(ui.Click(ui.Form.CmdOpen))
-        Return ui
-    End Function
-
     Private Shared Function Write8(ByVal ui As Screen, ByVal data1 As String, ByVal data2 As String, Optional ByVal board As String = "PD5306P-0") As String
         ui.Form.Data_8Byte(0).Text = data1
         ui.Form.Data_8Byte(1).Text = data2
@@ -40,7 +34,7 @@ Public Class OutputTests
 
     <Fact>
     Public Sub WriteByPortPutsEachValueOnTheChosenPorts()
-        Using ui As Screen = Open()
+        Using ui As Screen = Screen.Opened("Project1")
             Dim f As Object = ui.Form
             f.CmbPortNo_1Byte.SelectedIndex = 1
             f.Data_1Byte.Text = "5A"
@@ -63,7 +57,7 @@ Public Class OutputTests
 
     <Fact>
     Public Sub WriteBySignalSetsAndClearsTheChosenSignals()
-        Using ui As Screen = Open()
+        Using ui As Screen = Screen.Opened("Project1")
             Dim f As Object = ui.Form
             f.CmbSigNo_1Bit.SelectedIndex = 9
             Assert.Empty(ui.Click(f.Cmd_Out_1Bit))
@@ -77,7 +71,7 @@ Public Class OutputTests
 
     <Fact>
     Public Sub ClearAllSetsEveryOutputToZero()
-        Using ui As Screen = Open()
+        Using ui As Screen = Screen.Opened("Project1")
             Write8(ui, "FFFFFFFF", "FFFFFFFF")
             Assert.Empty(ui.Click(ui.Form.Cmd_Out_All0))
             Assert.Equal(Cleared, Screen.Out("PD5306P-0"))
@@ -86,7 +80,7 @@ Public Class OutputTests
 
     <Fact>
     Public Sub EachDirectionOptionClearsThenDrivesOnlyItsOutputs()
-        Using ui As Screen = Open()
+        Using ui As Screen = Screen.Opened("Project1")
             Dim expected() As String = {Cleared, "FF FF FF FF FF FF FF FF", "FF FF FF FF 00 00 00 00", "00 FF 00 FF 00 FF 00 FF", "80 80 80 80 80 80 80 80"}
             Write8(ui, "FFFFFFFF", "FFFFFFFF")
             For Each index As Integer In {2, 3, 4, 0, 1}
@@ -99,7 +93,7 @@ Public Class OutputTests
 
     <Fact>
     Public Sub ValueNotHexOrOutOfRangeShowsTheFormsMessageAndWritesNothing()
-        Using ui As Screen = Open()
+        Using ui As Screen = Screen.Opened("Project1")
             For Each value As String In {"1FF", "XYZ"}
                 ui.Form.Data_1Byte.Text = value
                 Assert.Equal("出力値には 0～FF(16進数)の値を入力して下さい。", Assert.Single(ui.Click(ui.Form.Cmd_Out_1Byte)))

@@ -27,6 +27,13 @@ Friend NotInheritable Class Screen
         Pump(100)
     End Sub
 
+    ''' <summary>Shows the program's Form1 and clicks its Open, which must show no message box.</summary>
+    Public Shared Function Opened(ByVal program As String) As Screen
+        Dim ui As New Screen(program)
+        Assert.Empty(ui.Click(ui.Form.CmdOpen))
+        Return ui
+    End Function
+
     ''' <summary>Clicks a button and returns the texts of the message boxes it showed.</summary>
     Public Function Click(ByVal button As Button) As List(Of String)
         Dim seen As Integer = Boxes.Count
