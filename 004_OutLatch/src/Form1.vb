@@ -116,6 +116,8 @@ Partial Friend Class Form1
 					MsgBox("全64点を出力にしました")
 				Else
 					Call ErrProc("出力設定")
+					Call Dio_Close(wTmpHandle)
+					LplOpenStatus.Text = "オープンエラー"
 					Exit Sub
 				End If
 			End If
