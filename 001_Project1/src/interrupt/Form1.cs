@@ -90,6 +90,8 @@ namespace interrupt
 		{
 			if( disposing )
 			{
+				// The board closes with the window, so no interrupt reaches a disposed form.
+				Pd5000pWrap.PD5000P.Dio_Close(m_hBoard);
 				if (components != null) 
 				{
 					components.Dispose();
@@ -509,8 +511,8 @@ namespace interrupt
 
 			LastTimerValue[0] = 0;
 			LastTimerValue[1] = 0;
-			LastTimerUnit[0] = 0;
-			LastTimerUnit[1] = 0;
+			LastTimerUnit[0] = 2;
+			LastTimerUnit[1] = 2;
 		}
 
 		///--------------------------------------------------------------------
@@ -664,14 +666,14 @@ namespace interrupt
 			// A failed read is reported, but the box below still appears, showing 0 for any value
 			// that was not read.
 			if(bRet == false) {
-				ErrProc("Dio_ReadIntrpt");
+				Invoke(new MessageDelegate(ErrProc), new object[]{"Dio_ReadIntrpt"});
 			}
 
 			// 入力データ変化情報(ByData1, ByData2)読出し
 			UInt32 ByData1 = 0, ByData2 = 0;
 			bRet = Pd5000pWrap.PD5000P.Dio_ReadInTransition(m_hBoard, ref ByData1, ref ByData2);
 			if(bRet == false) {
-				ErrProc("Dio_ReadInTransition");
+				Invoke(new MessageDelegate(ErrProc), new object[]{"Dio_ReadInTransition"});
 			}
 
 			// 割込み発生表示
