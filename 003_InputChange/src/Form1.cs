@@ -92,6 +92,8 @@ namespace InputChange
 		{
 			if( disposing )
 			{
+				// The board closes with the window, whether the user or a setting error closes it.
+				if (m_hBoard != 0) PD5000P.Dio_Close(m_hBoard);
 				if (components != null) 
 				{
 					components.Dispose();
@@ -589,6 +591,7 @@ namespace InputChange
                 BoardMsg.Text = "オープンしました。";
                 BoardKind.Enabled = false;
                 SwitchKind.Enabled = false;
+                OpenButton.Enabled = false;
                 // Resetting both caches to 0, which matches no radio option, makes the first tick
                 // write mode and direction to the new handle.
                 m_chgmode = 0;
@@ -623,6 +626,7 @@ namespace InputChange
                 BoardMsg.Text = "クローズしました。";
                 BoardKind.Enabled = true;
                 SwitchKind.Enabled = true;
+                OpenButton.Enabled = true;
                 // The handle is reset only when the close succeeds. After a failed close the old
                 // handle remains in place.
                 m_hBoard = 0;
