@@ -476,16 +476,22 @@ int Dio_In_nBit(int hBoard, uint32_t Cnt, const uint32_t *SignalNoArray, uint32_
     return leave(1);
 }
 
-/* Reads n ports from port p into one value, the lowest port in the lowest byte. */
+/* n ports from port[0] as one value, the lowest port in the lowest byte. */
+static uint32_t pack(const uint8_t *port, int n)
+{
+    uint32_t value = 0;
+    for (int i = 0; i < n; i++) value |= (uint32_t)port[i] << (8 * i);
+    return value;
+}
+
+/* Reads n ports from port p into one value. */
 static int read_bytes(int hBoard, uint32_t PortNo, int n, uint32_t *ReadData)
 {
     BOARD(hBoard);
     if (PortNo + n > 8) return leave(0);
     uint8_t port[8];
     read_ports(b, port);
-    uint32_t value = 0;
-    for (int i = 0; i < n; i++) value |= (uint32_t)port[PortNo + i] << (8 * i);
-    *ReadData = value;
+    *ReadData = pack(port + PortNo, n);
     return leave(1);
 }
 
@@ -493,9 +499,16 @@ int Dio_In_1Byte(int hBoard, uint32_t PortNo, uint32_t *ReadData) { return read_
 int Dio_In_2Byte(int hBoard, uint32_t PortNo, uint32_t *ReadData) { return read_bytes(hBoard, PortNo, 2, ReadData); }
 int Dio_In_4Byte(int hBoard, uint32_t PortNo, uint32_t *ReadData) { return read_bytes(hBoard, PortNo, 4, ReadData); }
 
+/* One read of .in for both words, so they never come from two versions of the file. */
 int Dio_In_8Byte(int hBoard, uint32_t PortNo, uint32_t *ReadData1, uint32_t *ReadData2)
 {
-    return PortNo == 0 && read_bytes(hBoard, 0, 4, ReadData1) && read_bytes(hBoard, 4, 4, ReadData2) ? 1 : fail(ERR_PARAM);
+    BOARD(hBoard);
+    if (PortNo != 0) return leave(0);
+    uint8_t port[8];
+    read_ports(b, port);
+    *ReadData1 = pack(port, 4);
+    *ReadData2 = pack(port + 4, 4);
+    return leave(1);
 }
 
 int Dio_In_nByte(int hBoard, uint32_t Cnt, const uint32_t *PortNoArray, uint32_t *RdDataArray)
