@@ -110,13 +110,13 @@ Friend Partial Class Form1
 		'// Device Name の選択 {  
 		Select Case CmBdName.SelectedIndex
 			Case 0
-				DeviceID = &HA0C6S      '// PD5006P
+				DeviceID = ID_PD5006P      '// PD5006P
 			Case 1
-				DeviceID = &HA0C7S      '// PD5106P
+				DeviceID = ID_PD5106P      '// PD5106P
 			Case 2
-				DeviceID = &HA0C8S      '// PD5206P
+				DeviceID = ID_PD5206P      '// PD5206P
 			Case 3
-				DeviceID = &HA0C9S      '// PD5306P
+				DeviceID = ID_PD5306P      '// PD5306P
 		End Select
 		'// Device Name の選択 }  
 
@@ -425,7 +425,7 @@ Friend Partial Class Form1
 
 			' On other boards the selection is ignored, and IoDirOptEnabled keeps the buttons
 			' disabled for them.
-			If (gDeviceID = &HA0C9S) Then
+			If (gDeviceID = ID_PD5306P) Then
 
 
 				' Data(0) covers ports 0 to 3 and Data(1) covers ports 4 to 7, one byte per
@@ -486,7 +486,7 @@ Friend Partial Class Form1
 		Call IoDirOptEnabled()    '// 入力／出力の指定の表示制御
 
 		'// PD5306Pの場合  
-		If (gDeviceID = &HA0C9S) Then
+		If (gDeviceID = ID_PD5306P) Then
 			' Checking this button raises OptIoDir_CheckedChanged, which already sends 0, 0.
 			' The explicit call below covers a button that is already checked, where no event
 			' fires.
@@ -534,7 +534,7 @@ Friend Partial Class Form1
 		Dim Index As Short
 
 		'// Boardに応じて処理を分ける {  
-		If (gDeviceID = &HA0C9S) Then
+		If (gDeviceID = ID_PD5306P) Then
 			'// PD5306Pの場合 {  
 			For Index = 0 To 4
 				'// イネーブル {  

@@ -90,12 +90,10 @@ Partial Friend Class Form1
 		'コンボボックスで設定した、I/Oボードの名称（デバイスID）の取り出し
 		wBdIndex = CmbBdName.SelectedIndex
 		Select Case wBdIndex
-			' Device IDs are 16-bit values held in a signed Short. For example, &HA0C6 = 41158,
-			' and 41158 - 65536 = -24378.
-			Case 0 : wDeviceID = -24378 'PD5006P (&HA0C6)
-			Case 1 : wDeviceID = -24377 'PD5106P (&HA0C7)
-			Case 2 : wDeviceID = -24376 'PD5206P (&HA0C8)
-			Case 3 : wDeviceID = -24375 'PD5306P (&HA0C9)
+			Case 0 : wDeviceID = ID_PD5006P 'PD5006P (&HA0C6)
+			Case 1 : wDeviceID = ID_PD5106P 'PD5106P (&HA0C7)
+			Case 2 : wDeviceID = ID_PD5206P 'PD5206P (&HA0C8)
+			Case 3 : wDeviceID = ID_PD5306P 'PD5306P (&HA0C9)
 		End Select
 		
 		'ボード番号（スイッチナンバー）の取り出し
@@ -108,7 +106,7 @@ Partial Friend Class Form1
 			LplOpenStatus.Text = "オープンしました。"
 			
 			'PD5306Pの場合、全点出力にしておく
-			If wDeviceID = -24375 Then
+			If wDeviceID = ID_PD5306P Then
 				' A mask of -1 sets every bit in both 32-bit words, which makes all 64 points
 				' outputs.
 				wRet = Dio_SetIoDir(wTmpHandle, -1, -1)
@@ -162,7 +160,7 @@ Partial Friend Class Form1
 			Select Case gDeviceID
 				' Only PD5206P enables the timer controls. PD5106P and PD5306P get command and
 				' strobe latching only.
-				Case -24377 'PD5106P
+				Case ID_PD5106P 'PD5106P
 					'外部ストローブ信号と命令による出力同時セット有効
 					CmdOutWrite.Enabled = True '出力データ設定フレーム有効
 					CmdOutLach.Enabled = True '出力同時セット実行フレーム有効
@@ -172,7 +170,7 @@ Partial Friend Class Form1
 					LpTimer1Exe.Enabled = False 'タイマ１経過表示ラベル無効
 					LpTimer1Unit.Enabled = False 'タイマ１単位表示ラベル無効
 					Timer1.Enabled = True 'Timerの有効化
-				Case -24375 'PD5306P
+				Case ID_PD5306P 'PD5306P
 					'外部ストローブ信号と命令による出力同時セット有効
 					CmdOutWrite.Enabled = True '出力データ設定フレーム有効
 					CmdOutLach.Enabled = True '出力同時セット実行フレーム有効
@@ -182,7 +180,7 @@ Partial Friend Class Form1
 					LpTimer1Exe.Enabled = False 'タイマ１経過表示ラベル無効
 					LpTimer1Unit.Enabled = False 'タイマ１単位表示ラベル無効
 					Timer1.Enabled = True 'Timerの有効化
-				Case -24376 'PD5206P
+				Case ID_PD5206P 'PD5206P
 					'外部ストローブ信号と命令による出力同時セット有効
 					CmdOutWrite.Enabled = True '出力データ設定フレーム有効
 					CmdOutLach.Enabled = True '出力同時セット実行フレーム有効
@@ -193,7 +191,7 @@ Partial Friend Class Form1
 					LpTimer1Exe.Enabled = True 'タイマ１経過表示ラベル有効
 					LpTimer1Unit.Enabled = True 'タイマ１単位表示ラベル有効
 					Timer1.Enabled = True 'Timerの有効化
-				Case -24378 'PD5006P
+				Case ID_PD5006P 'PD5006P
 					' Nothing is enabled here and Timer1 is not started, so the board stays open
 					' until Close is pressed.
 					Call ErrProcEx("PD5006Pは入力64点の為、本サンプルは機能しません。クローズしてください")
@@ -232,7 +230,7 @@ Partial Friend Class Form1
 		
 		
 		'デバイスIDがPD5206Pの場合
-		If gDeviceID = -24376 Then
+		If gDeviceID = ID_PD5206P Then
 			'出力同時セット無効設定(タイマ)
 			wRet = Dio_SetSmlOutTimer(ghBoard, 0) '(0)：使用しない
 			If wRet = 0 Then
@@ -431,7 +429,7 @@ Partial Friend Class Form1
 		End If
 		
 		'デバイスIDがPD5206Pの場合
-		If gDeviceID = -24376 Then
+		If gDeviceID = ID_PD5206P Then
 			'*****
 			'タイマー１による出力同時セットが、有効になっていれば
 			If CheckTimerOutLatch.CheckState = System.Windows.Forms.CheckState.Checked Then
@@ -522,7 +520,7 @@ Partial Friend Class Form1
 	'=========================================================================
 	Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
 		Dim stData As Integer
-		If m.Msg = &H500 Then
+		If m.Msg = WM_INTRPT Then
 			' WParam is passed in the position where the other calls take the board handle.
 			If Dio_ReadIntrpt(m.WParam.ToInt32(), stData) <> 0 Then
 				If (stData And &H20) <> 0 Then
@@ -531,7 +529,7 @@ Partial Friend Class Form1
 				End If
 			End If
 		End If
-		' Always called, so the form still handles every message, including &H500.
+		' Always called, so the form still handles every message, including WM_INTRPT.
 		MyBase.WndProc(m)
 	End Sub
 	

@@ -71,9 +71,9 @@ Partial Friend Class Form1
         Select Case BdNo
             ' These cases follow the item order of CmBdName. Reordering the list changes which
             ' device is opened.
-            Case 0 : DeviceID = -24377  'PD-5106P
-            Case 1 : DeviceID = -24376  'PD-5206P
-            Case 2 : DeviceID = -24375  'PD-5306P
+            Case 0 : DeviceID = ID_PD5106P  'PD-5106P
+            Case 1 : DeviceID = ID_PD5206P  'PD-5206P
+            Case 2 : DeviceID = ID_PD5306P  'PD-5306P
         End Select
         result = Nv_PiDio_DLL.Dio_Open(DeviceID, sw, 0, hBoard)
         ' The driver returns 0 on failure. ErrProc then reads the code with Dio_GetLastError, so
@@ -231,7 +231,7 @@ Err:    MsgBox("出力値には 0～FF(16進数)の値を入力して下さい�
         If eventSender.Checked Then
             Dim index As Short = OptIoDir.GetIndex(eventSender)
             Dim IoDir(1) As Integer
-            If gDeviceID = -24375 Then 'PD-5306P
+            If gDeviceID = ID_PD5306P Then 'PD-5306P
                 ' Outputs are cleared before the direction changes, as LblIoDirNote tells the
                 ' user. If clearing fails, the direction is left as it was.
                 Dim result As Integer = Nv_PiDio_DLL.Dio_Out_8Byte(ghBoard, 0, 0, 0) '出力クリア
@@ -271,7 +271,7 @@ Err:    MsgBox("出力値には 0～FF(16進数)の値を入力して下さい�
     'ポート番号・信号番号の初期設定
     '-------------------------------------------------
     Sub InitCmbPortSigNo()
-        If gDeviceID = -24376 Then 'PD-5206P
+        If gDeviceID = ID_PD5206P Then 'PD-5206P
             CmbPortNo_1Byte.SelectedIndex = 4    'ポート番号の初期値
             CmbPortNo_2Byte.SelectedIndex = 4
             CmbPortNo_4Byte.SelectedIndex = 4
@@ -304,7 +304,7 @@ Err:    MsgBox("出力値には 0～FF(16進数)の値を入力して下さい�
         Call IoDirOptEnabled()
         '入出力の指定は、PD-5306Pのみ有効。
         '出力に設定し、出力値をすべて０にする。
-        If gDeviceID = -24375 Then
+        If gDeviceID = ID_PD5306P Then
             ' This raises CheckedChanged, which reads gDeviceID, so gDeviceID must be set before
             ' SetModePara runs. If option 1 is already checked, no event fires, which is why the
             ' direction is also set explicitly below.
@@ -319,7 +319,7 @@ Err:    MsgBox("出力値には 0～FF(16進数)の値を入力して下さい�
         result_x = Nv_PiDio_DLL.Dio_SetSmlOutStbCmd(ghBoard, 0)
         If result_x = 0 Then Call ErrProc("Dio_SetSmlOutStbCmd")
         'SMLパルス出力幅を0(ns)に設定。
-        If gDeviceID = -24376 Then 'PD-5206P
+        If gDeviceID = ID_PD5206P Then 'PD-5206P
             result_x = Nv_PiDio_DLL.Dio_SetSmlOutTimer(ghBoard, 0)
             If result_x = 0 Then Call ErrProc("Dio_SetSmlOutTimer")
         End If
@@ -328,7 +328,7 @@ Err:    MsgBox("出力値には 0～FF(16進数)の値を入力して下さい�
     '-------------------------------------------------
     Sub IoDirOptEnabled()
         Dim i As Short
-        If gDeviceID = -24375 Then '入出力の指定は、PD-5306Pのみ有効。
+        If gDeviceID = ID_PD5306P Then '入出力の指定は、PD-5306Pのみ有効。
             For i = 0 To 4
                 OptIoDir(i).Enabled = True
             Next i
@@ -344,7 +344,7 @@ Err:    MsgBox("出力値には 0～FF(16進数)の値を入力して下さい�
     '-------------------------------------------------
     Sub ErrProc(ByRef ErrFunc As String)
         Dim ErrCode As Integer = Nv_PiDio_DLL.Dio_GetLastError()
-        ' 48 shows the exclamation icon. The code is shown in hex.
-        MsgBox(ErrFunc & " エラー発生！　エラーコード = " & Hex(ErrCode) & " h", 48)
+        ' The code is shown in hex.
+        MsgBox(ErrFunc & " エラー発生！　エラーコード = " & Hex(ErrCode) & " h", MsgBoxStyle.Exclamation)
     End Sub
 End Class

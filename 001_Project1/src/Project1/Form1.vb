@@ -88,10 +88,10 @@ Partial Friend Class Form1
         'ボード名称によりデバイスＩＤを選択
         Select Case lBdType
             ' The cases follow the order of CmBdName.Items. If no case matches, lDeviceID stays 0.
-            Case 0 : lDeviceID = -24378     'PD5006P
-            Case 1 : lDeviceID = -24377     'PD5106P
-            Case 2 : lDeviceID = -24376     'PD5206P
-            Case 3 : lDeviceID = -24375     'PD5306P
+            Case 0 : lDeviceID = ID_PD5006P     'PD5006P
+            Case 1 : lDeviceID = ID_PD5106P     'PD5106P
+            Case 2 : lDeviceID = ID_PD5206P     'PD5206P
+            Case 3 : lDeviceID = ID_PD5306P     'PD5306P
         End Select
 
         'ボードオープン
@@ -197,7 +197,7 @@ Partial Friend Class Form1
         End If
 
         'タイマの選択
-        If gDeviceID = -24376 Then
+        If gDeviceID = ID_PD5206P Then
             If Dio_SetSmlOutTimer(ghBoard, 0) = 0 Then
                 Call ErrProc("Dio_SetSmlOutTimer")
             End If
@@ -288,9 +288,9 @@ Partial Friend Class Form1
     End Sub
     '********************** ウインドウプロシージャフック処理 ********************
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
-        ' Only message &H500 goes to Intrpt, before the base handling. WParam is passed on as the
+        ' Only message WM_INTRPT goes to Intrpt, before the base handling. WParam is passed on as the
         ' board handle, so the interrupt is read from the board that raised it, not from ghBoard.
-        If m.Msg = &H500 Then
+        If m.Msg = WM_INTRPT Then
             Call Intrpt(m.WParam.ToInt32, m.LParam.ToInt32)
         End If
         MyBase.WndProc(m)
