@@ -281,7 +281,7 @@ Partial Friend Class Form1
         ' Hex gives no prefix, so 255 appears as "FFh".
         strOutMsg = "割り込み発生！" & vbCr & vbCr _
                     & "割り込み要因 = " & Hex(InMode) & "h" & vbCr & vbCr _
-                    & "入力変化情報 = " & CStr(Hex(IoData(0))) & "h, " & CStr(Hex(IoData(1))) & "h"
+                    & "入力変化情報 = " & Hex(IoData(0)) & "h, " & Hex(IoData(1)) & "h"
 
         '割込要因と入力変化情報の表示
         MsgBox(strOutMsg)
@@ -302,7 +302,7 @@ Partial Friend Class Form1
         Dim lRet As Integer
 
         lRet = Dio_GetLastError()
-        MsgBox(ErrFunc & " エラー発生！　エラーコード = " & CStr(Hex(lRet)) & " h", MsgBoxStyle.Exclamation)
+        MsgBox(ErrFunc & " エラー発生！　エラーコード = " & Hex(lRet) & " h", MsgBoxStyle.Exclamation)
     End Sub
 End Class
 End Namespace
