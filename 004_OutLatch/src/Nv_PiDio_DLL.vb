@@ -184,7 +184,7 @@ Module Nv_PiDio_DLL
     ''' bad input argument. ErrProc prints codes in hex, so ERR_OPEN_BOARD appears as 201 h.
     ''' </summary>
     Public Const ERR_PORT_NO As Short = &H101S                    '// ポートＮｏエラー（PCI非対応）
-    Public Const EER_INTRPT_OPEN As Short = &H102S            '// 割込みオープン失敗
+    Public Const ERR_INTRPT_OPEN As Short = &H102S            '// 割込みオープン失敗
     '// Open エラー
     Public Const ERR_ALREADY_OPEN As Short = &H200S           '// 二重オープン
     Public Const ERR_OPEN_BOARD As Short = &H201S                 '// ボードオープン失敗
