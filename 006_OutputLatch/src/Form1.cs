@@ -541,10 +541,10 @@ namespace OutputLatch
 		private void OpenButton_Click(object sender, System.EventArgs e)
 		{
 			// Order must match the BoardKind items, because SelectedIndex indexes this table.
-			uint[] m_Tbl_dev = new uint[]{(UInt32)DEV.PD5006P,		// 0
-										(UInt32)DEV.PD5106P,		// 1
-										(UInt32)DEV.PD5206P,		// 2
-										(UInt32)DEV.PD5306P};		// 3
+			uint[] m_Tbl_dev = new uint[]{(UInt32)DEV.ID_PD5006P,		// 0
+										(UInt32)DEV.ID_PD5106P,		// 1
+										(UInt32)DEV.ID_PD5206P,		// 2
+										(UInt32)DEV.ID_PD5306P};		// 3
 
  			bool	ret;
 			// デバイスIDとスイッチ番号取得
@@ -566,7 +566,7 @@ namespace OutputLatch
 			BoardMsg.Text = "オープンしました。";
 
 			// PD5306P時、全ビット出力へ
-			if( m_devid == (ushort)DEV.PD5306P )
+			if( m_devid == (ushort)DEV.ID_PD5306P )
 			{
 				// On the PD5306P both 32-bit masks set all 64 points to output before any write.
 				if( PD5000P.Dio_SetIoDir(m_hBoard, UInt32.MaxValue, UInt32.MaxValue) == false ) 
@@ -595,8 +595,8 @@ namespace OutputLatch
 				// The ONSTB edge is always rising here. Only the OTSTB edge follows the radio
 				// buttons.
 				if ( PD5000P.Dio_SetStrobeDir(m_hBoard, 
-											EDGE_TRG.RISING,		// 内部/外部ONSTB信号トリガエッジ
-											EDGE_TRG.RISING)		// 内部/外部OTSTB信号トリガエッジ
+											EDGE_TRG.EDGE_P,		// 内部/外部ONSTB信号トリガエッジ
+											EDGE_TRG.EDGE_P)		// 内部/外部OTSTB信号トリガエッジ
 					== false ) 
 				{
 					ErrProc("外部ストローブ信号変化設定");
@@ -606,8 +606,8 @@ namespace OutputLatch
 			else											//立ち下がり
 			{
 				if ( PD5000P.Dio_SetStrobeDir(m_hBoard, 
-											EDGE_TRG.RISING,		// 内部/外部ONSTB信号トリガエッジ
-											EDGE_TRG.FALLING)	// 内部/外部OTSTB信号トリガエッジ
+											EDGE_TRG.EDGE_P,		// 内部/外部ONSTB信号トリガエッジ
+											EDGE_TRG.EDGE_M)	// 内部/外部OTSTB信号トリガエッジ
 					== false ) 
 				{
 					ErrProc("外部ストローブ信号変化設定");
@@ -623,11 +623,11 @@ namespace OutputLatch
 			// PD5006P enables no writing.
 			switch( m_devid )
 			{
-				case (ushort)DEV.PD5006P:								// PD5006P
+				case (ushort)DEV.ID_PD5006P:								// PD5006P
 					ErrProcEx("PD5006Pは入力64点の為、本サンプルは機能しません\nクローズしてください");
 					break;
-				case (ushort)DEV.PD5106P:								// PD5106P
-				case (ushort)DEV.PD5306P:								// PD5306P
+				case (ushort)DEV.ID_PD5106P:								// PD5106P
+				case (ushort)DEV.ID_PD5306P:								// PD5306P
 						WriteButton.Enabled = true;
 						OutputExeButton.Enabled = true;
 						CheckTimer1.Enabled = false;
@@ -636,7 +636,7 @@ namespace OutputLatch
 						Timer1Exe.Enabled = false;
 						UnitExe.Enabled = false;
 					break;
-				case (ushort)DEV.PD5206P:								// PD5206P
+				case (ushort)DEV.ID_PD5206P:								// PD5206P
 						WriteButton.Enabled = true;
 						OutputExeButton.Enabled = true;
 						Timer1ExeButton.Enabled = true;
@@ -657,14 +657,14 @@ namespace OutputLatch
 			timer1.Dispose();
 
 			// 出力同時セット無効設定(OUTSTB、命令)
-			if ( PD5000P.Dio_SetSmlOutStbCmd(m_hBoard, ENABLED.SML_DISABLED) == false ) 
+			if ( PD5000P.Dio_SetSmlOutStbCmd(m_hBoard, ENABLED.FALSE) == false ) 
 			{
 				ErrProc("出力同時セット無効設定(OUTSTB、命令)");
 			}
 			// 出力同時セット無効設定(タイマ)
-			if ( m_devid == (ushort)DEV.PD5206P )				// PD5206Pの場合
+			if ( m_devid == (ushort)DEV.ID_PD5206P )				// PD5206Pの場合
 			{
-				if ( PD5000P.Dio_SetSmlOutTimer(m_hBoard, ENABLED.SML_DISABLED) == false ) 
+				if ( PD5000P.Dio_SetSmlOutTimer(m_hBoard, ENABLED.FALSE) == false ) 
 				{
 					ErrProc("出力同時セット無効設定(タイマ)");
 				}
@@ -778,11 +778,11 @@ namespace OutputLatch
 
 			// 設定値取得
 			ulValue = System.UInt32.Parse(CmbTimer1.SelectedItem.ToString());
-			// The unit comes from the combo index: 0 gives TSCALE.US, anything else TSCALE.MS. For
+			// The unit comes from the combo index: 0 gives TSCALE.MICRO, anything else TSCALE.MILLI. For
 			// example, 500 with index 1 sets a 500 ms one-pulse timer.
 			uint	Unit = System.UInt32.Parse(CmbUnit.SelectedIndex.ToString());
 			TSCALE	ts;
-			if( Unit == 0 ){ ts = TSCALE.US; }else{ ts = TSCALE.MS; }
+			if( Unit == 0 ){ ts = TSCALE.MICRO; }else{ ts = TSCALE.MILLI; }
 
 			// 割込み時コールバックルーチン設定
 			PD5000P.callback[0] = new PD5000P.UserThread(IntrptFunc);
@@ -796,7 +796,7 @@ namespace OutputLatch
 			// また、起動パラメータの「CLK_TIM分解能」項目の	CLK_TIMの周期が
 			// 200MHzでない場合は、使用できる最小タイマ値が「μs」の場合は
 			// 大きくなります（最小単位の値が大きくなります）。
-			if ( PD5000P.Dio_SetTimer(m_hBoard, TIMER.TMR1, ulValue, ts) == false ) 
+			if ( PD5000P.Dio_SetTimer(m_hBoard, TIMER.TIMER1, ulValue, ts) == false ) 
 			{
 				ErrProc("Dio_SetTimer");
 			}
@@ -809,7 +809,7 @@ namespace OutputLatch
 			}
 
 			// タイマ１動作開始
-			if ( PD5000P.Dio_StartTimer(m_hBoard, TIMER.TMR1, TMODE.ONEPULSE) == false ) 
+			if ( PD5000P.Dio_StartTimer(m_hBoard, TIMER.TIMER1, TMODE.RUN_SINGLE) == false ) 
 			{
 				ErrProc("Dio_StartTimer");
 			}
@@ -859,7 +859,7 @@ namespace OutputLatch
 				// reset it to 0 so the first tick on a new handle always applies the setting.
 				if(m_latchcmd != 1)
 				{
-					if ( PD5000P.Dio_SetSmlOutStbCmd(m_hBoard, ENABLED.SML_ENABLED) == false ) 
+					if ( PD5000P.Dio_SetSmlOutStbCmd(m_hBoard, ENABLED.TRUE) == false ) 
 					{
 						ErrProc("出力同時セット有効設定(OUTSTB、命令)");
 					}
@@ -872,7 +872,7 @@ namespace OutputLatch
 			{
 				if(m_latchcmd != 2)
 				{
-					if ( PD5000P.Dio_SetSmlOutStbCmd(m_hBoard, ENABLED.SML_DISABLED) == false ) 
+					if ( PD5000P.Dio_SetSmlOutStbCmd(m_hBoard, ENABLED.FALSE) == false ) 
 					{
 						ErrProc("出力同時セット有効設定(INSTB、命令)");
 					}
@@ -881,13 +881,13 @@ namespace OutputLatch
 			}
 
 			// タイマ１による出力同時セットの表示(PD5206P時のみ)
-			if( m_devid == (ushort)DEV.PD5206P )			// PD5206Pの場合
+			if( m_devid == (ushort)DEV.ID_PD5206P )			// PD5206Pの場合
 			{
 				if( CheckTimer1.Checked == true )			// タイマ１による出力同時セット有効 
 				{
 					if(m_latchtimer != 1)
 					{
-						if ( PD5000P.Dio_SetSmlOutTimer(m_hBoard, ENABLED.SML_ENABLED) == false ) 
+						if ( PD5000P.Dio_SetSmlOutTimer(m_hBoard, ENABLED.TRUE) == false ) 
 						{
 							ErrProc("出力同時セット有効設定(タイマ)");
 						}
@@ -898,7 +898,7 @@ namespace OutputLatch
 				{
 					if(m_latchtimer != 2)
 					{
-						if ( PD5000P.Dio_SetSmlOutTimer(m_hBoard, ENABLED.SML_DISABLED) == false ) 
+						if ( PD5000P.Dio_SetSmlOutTimer(m_hBoard, ENABLED.FALSE) == false ) 
 						{
 							ErrProc("出力同時セット有効設定(タイマ)");
 						}
@@ -915,8 +915,8 @@ namespace OutputLatch
 				if(m_BefOutStbDir != 1)
 				{
 					if ( PD5000P.Dio_SetStrobeDir(m_hBoard, 
-													EDGE_TRG.RISING,		// 内部/外部ONSTB信号トリガエッジ
-													EDGE_TRG.RISING)		// 内部/外部OTSTB信号トリガエッジ
+													EDGE_TRG.EDGE_P,		// 内部/外部ONSTB信号トリガエッジ
+													EDGE_TRG.EDGE_P)		// 内部/外部OTSTB信号トリガエッジ
 						== false ) 
 					{
 						ErrProc("外部ストローブ信号変化設定");
@@ -929,8 +929,8 @@ namespace OutputLatch
 				if(m_BefOutStbDir != 2)
 				{
 					if ( PD5000P.Dio_SetStrobeDir(m_hBoard, 
-													EDGE_TRG.RISING,	// 内部/外部ONSTB信号トリガエッジ
-													EDGE_TRG.FALLING)	// 内部/外部OTSTB信号トリガエッジ
+													EDGE_TRG.EDGE_P,	// 内部/外部ONSTB信号トリガエッジ
+													EDGE_TRG.EDGE_M)	// 内部/外部OTSTB信号トリガエッジ
 						== false ) 
 					{
 						ErrProc("外部ストローブ信号変化設定");
@@ -946,7 +946,7 @@ namespace OutputLatch
 
 			// ulUnit indexes strUnit, where 0 is μs and 1 is ms. The labels are rewritten only
 			// when the value or unit changes.
-			ret = PD5000P.Dio_ReadCurrentTimer(m_hBoard, TIMER.TMR1, ref ulValue, ref ulUnit);
+			ret = PD5000P.Dio_ReadCurrentTimer(m_hBoard, TIMER.TIMER1, ref ulValue, ref ulUnit);
 
 			if( ret == true )
 			{

@@ -31,7 +31,6 @@ namespace Pd5000pWrap {
         ID_PD5106P = 0xA0C7, /* PD5000P 型番:PD5106P(6U) SW No.0 あり */
         ID_PD5206P = 0xA0C8, /* PD5000P 型番:PD5206P(6U) SW No.0 あり */
         ID_PD5306P = 0xA0C9, /* PD5000P 型番:PD5306P(6U) SW No.0 あり */
-        PD5006P = ID_PD5006P, PD5106P = ID_PD5106P, PD5206P = ID_PD5206P, PD5306P = ID_PD5306P
     };
 
     /// <summary>
@@ -62,13 +61,13 @@ namespace Pd5000pWrap {
     };
 
     public enum TIMER : uint {
-        TIMER0 = 0, TIMER1, TIMER2, TIMER3, TIMER_0 = TIMER0, TIMER_1 = TIMER1, TMR1 = TIMER1
+        TIMER0 = 0, TIMER1, TIMER2, TIMER3
     };
     public enum TSCALE : uint {
-        MICRO = 0, MILLI, US = MICRO, MS = MILLI, TSCALE_MS = MILLI
+        MICRO = 0, MILLI
     };
     public enum EDGE_TRG : uint {
-        EDGE_P = 0, EDGE_M, RISING = EDGE_P, FALLING = EDGE_M       // タイミング信号の立ち上がり, タイミング信号の立ち下がり
+        EDGE_P = 0, EDGE_M       // タイミング信号の立ち上がり, タイミング信号の立ち下がり
     };
     /// <summary>
     /// RUN_SINGLE and STOP share 0 and RUN_CYCLE and STOP_CYCLE share 1, so the driver cannot tell
@@ -79,7 +78,7 @@ namespace Pd5000pWrap {
         /// <summary>
         /// SW OPEN
         /// </summary>
-        RUN_SINGLE = 0, STOP = 0, TMODE_SINGLE = RUN_SINGLE, ONEPULSE = RUN_SINGLE,
+        RUN_SINGLE = 0, STOP = 0,
         /// <summary>
         /// SW CLOSE
         /// </summary>
@@ -97,7 +96,7 @@ namespace Pd5000pWrap {
     /// <summary>
     /// Passed as a 32-bit value of 0 or 1 rather than a marshalled bool.
     /// </summary>
-    public enum ENABLED : uint { FALSE = 0, TRUE = 1, DISABLE = FALSE, SML_DISABLED = FALSE, SML_ENABLED = TRUE };
+    public enum ENABLED : uint { FALSE = 0, TRUE = 1 };
 #endregion 
 
     #region (3) 関数の定義

@@ -101,11 +101,11 @@ public class OutputLatchTests
             screen.Click("OpenButton");
             var hBoard = (int)typeof(OutputLatch.Form1).GetField("m_hBoard", BindingFlags.NonPublic | BindingFlags.Static).GetValue(null);
             PD5000P.Dio_GetStrobeDir(hBoard, out instb, out otstb);
-            Assert.Equal(EDGE_TRG.RISING + " " + EDGE_TRG.FALLING, instb + " " + otstb);
+            Assert.Equal(EDGE_TRG.EDGE_P + " " + EDGE_TRG.EDGE_M, instb + " " + otstb);
             screen.Get<RadioButton>("RadioOutStbUp").Checked = true;
             screen.Pump(250);
             PD5000P.Dio_GetStrobeDir(hBoard, out instb, out otstb);
-            Assert.Equal(EDGE_TRG.RISING + " " + EDGE_TRG.RISING, instb + " " + otstb);
+            Assert.Equal(EDGE_TRG.EDGE_P + " " + EDGE_TRG.EDGE_P, instb + " " + otstb);
         }
     }
 }

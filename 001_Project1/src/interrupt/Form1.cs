@@ -479,8 +479,8 @@ namespace interrupt
 			}
 
 			// タイマ停止
-			Pd5000pWrap.PD5000P.Dio_StopTimer(m_hBoard, Pd5000pWrap.TIMER.TIMER_0, Pd5000pWrap.TMODE.TMODE_SINGLE );
-			Pd5000pWrap.PD5000P.Dio_StopTimer(m_hBoard, Pd5000pWrap.TIMER.TIMER_1, Pd5000pWrap.TMODE.TMODE_SINGLE );
+			Pd5000pWrap.PD5000P.Dio_StopTimer(m_hBoard, Pd5000pWrap.TIMER.TIMER0, Pd5000pWrap.TMODE.RUN_SINGLE );
+			Pd5000pWrap.PD5000P.Dio_StopTimer(m_hBoard, Pd5000pWrap.TIMER.TIMER1, Pd5000pWrap.TMODE.RUN_SINGLE );
 
 			// 監視停止
 			TimerJob.Dispose();
@@ -522,7 +522,7 @@ namespace interrupt
 		{
 			// タイマスタート
 			if(!Pd5000pWrap.PD5000P.Dio_StartTimer(m_hBoard,
-				Pd5000pWrap.TIMER.TIMER_0, Pd5000pWrap.TMODE.TMODE_SINGLE )) {
+				Pd5000pWrap.TIMER.TIMER0, Pd5000pWrap.TMODE.RUN_SINGLE )) {
 				ErrProc("Dio_StartTimer(#0) ");
 			}
 		}
@@ -534,7 +534,7 @@ namespace interrupt
 		{
 			// タイマスタート
 			if(!Pd5000pWrap.PD5000P.Dio_StartTimer(m_hBoard,
-				Pd5000pWrap.TIMER.TIMER_1, Pd5000pWrap.TMODE.TMODE_SINGLE )) {
+				Pd5000pWrap.TIMER.TIMER1, Pd5000pWrap.TMODE.RUN_SINGLE )) {
 				ErrProc("Dio_StartTimer(#1)");
 			}
 		}
@@ -555,10 +555,10 @@ namespace interrupt
 			}
 
 			// タイマ値をセット
-			if (!Pd5000pWrap.PD5000P.Dio_SetTimer(m_hBoard, Pd5000pWrap.TIMER.TIMER_0, 2000, Pd5000pWrap.TSCALE.TSCALE_MS)) {
+			if (!Pd5000pWrap.PD5000P.Dio_SetTimer(m_hBoard, Pd5000pWrap.TIMER.TIMER0, 2000, Pd5000pWrap.TSCALE.MILLI)) {
 				ErrProc("Dio_SetTimer");
 			}
-			if (!Pd5000pWrap.PD5000P.Dio_SetTimer(m_hBoard, Pd5000pWrap.TIMER.TIMER_1, 3000, Pd5000pWrap.TSCALE.TSCALE_MS)) {
+			if (!Pd5000pWrap.PD5000P.Dio_SetTimer(m_hBoard, Pd5000pWrap.TIMER.TIMER1, 3000, Pd5000pWrap.TSCALE.MILLI)) {
 				ErrProc("Dio_SetTimer");
 			}
 
@@ -569,7 +569,7 @@ namespace interrupt
 
 			// PD5206P 汎用タイマをイールドする
 			if(m_devid == 41160) {
-				if(!Pd5000pWrap.PD5000P.Dio_SetSmlOutTimer(m_hBoard, Pd5000pWrap.ENABLED.DISABLE)) {
+				if(!Pd5000pWrap.PD5000P.Dio_SetSmlOutTimer(m_hBoard, Pd5000pWrap.ENABLED.FALSE)) {
 					ErrProc("Dio_SetSmlOutTimer");
 				}
 			}
@@ -598,7 +598,7 @@ namespace interrupt
 			String[] Unit = {"μs", "ms"};
 
 			// タイマ０読出し - Read Timer#0
-			if(Pd5000pWrap.PD5000P.Dio_ReadCurrentTimer(m_hBoard, Pd5000pWrap.TIMER.TIMER_0, ref dat, ref unit)) {
+			if(Pd5000pWrap.PD5000P.Dio_ReadCurrentTimer(m_hBoard, Pd5000pWrap.TIMER.TIMER0, ref dat, ref unit)) {
 				// Labels are written only when the value changes, not on every tick.
 				if(LastTimerValue[0] != dat) {
 					ReadTimer0Timer.Text = dat.ToString();
@@ -613,7 +613,7 @@ namespace interrupt
 			}
 
 			// タイマ１読出し - Read Timer#1
-			if(Pd5000pWrap.PD5000P.Dio_ReadCurrentTimer(m_hBoard, Pd5000pWrap.TIMER.TIMER_1, ref dat, ref unit)) {
+			if(Pd5000pWrap.PD5000P.Dio_ReadCurrentTimer(m_hBoard, Pd5000pWrap.TIMER.TIMER1, ref dat, ref unit)) {
 				if(LastTimerValue[1] != dat) {
 					ReadTimer1Timer.Text = dat.ToString();
 					LastTimerValue[1] = dat;
@@ -636,13 +636,13 @@ namespace interrupt
 			Pd5000pWrap.TSCALE Unit1 = 0;
 			String[] Str = {"μs", "ms"};
 
-			Boolean bRet = Pd5000pWrap.PD5000P.Dio_GetTimer(m_hBoard, Pd5000pWrap.TIMER.TIMER_0, ref TimerValue0, ref Unit0);
+			Boolean bRet = Pd5000pWrap.PD5000P.Dio_GetTimer(m_hBoard, Pd5000pWrap.TIMER.TIMER0, ref TimerValue0, ref Unit0);
 			if(bRet == false) {
 				// Returning here leaves all set-value labels unchanged, even if timer 0 was read.
 				ErrProc("Dio_GetTimer");
 				return;
 			}
-			bRet = Pd5000pWrap.PD5000P.Dio_GetTimer(m_hBoard, Pd5000pWrap.TIMER.TIMER_1, ref TimerValue1, ref Unit1);
+			bRet = Pd5000pWrap.PD5000P.Dio_GetTimer(m_hBoard, Pd5000pWrap.TIMER.TIMER1, ref TimerValue1, ref Unit1);
 			if(bRet == false) {
 				ErrProc("Dio_GetTimer");
 				return;
