@@ -574,9 +574,9 @@ namespace InputChange
         private void OpenButton_Click(object sender, System.EventArgs e)
         {
             /* ボード名、スイッチ番号を設定 */
-            ushort[] devname = { 41158, 41159, 41160, 41161 };
+            ushort[] devid = { (ushort)DEV.ID_PD5006P, (ushort)DEV.ID_PD5106P, (ushort)DEV.ID_PD5206P, (ushort)DEV.ID_PD5306P };
 
-            m_devid = devname[BoardKind.SelectedIndex];
+            m_devid = devid[BoardKind.SelectedIndex];
             // SwitchKind items are the decimal strings "0" to "15", so the parse gives the switch
             // number directly.
             m_swno = ushort.Parse(SwitchKind.SelectedItem.ToString());
@@ -598,7 +598,7 @@ namespace InputChange
                 m_chgdir = 0;
                 // The board stays open but the timer and read buttons stay off, leaving Close as
                 // the only useful action.
-                if (m_devid == 41159)
+                if (m_devid == (ushort)DEV.ID_PD5106P)
                 {
                     ErrProcEx("PD5106Pは出力64点の為、本サンプルは機能しません\nクローズしてください");
                 }

@@ -426,12 +426,12 @@ namespace interrupt
 		private void OpenButton_Click(object sender, System.EventArgs e)
 		{
 			// The order must match the BoardKind items, because the selected index picks the
-			// device ID; 41160 is the third entry, the one SetModePara tests for.
+			// device ID; ID_PD5206P is the third entry, the one SetModePara tests for.
 			ushort[] DEVID = new ushort[] {
-											  41158,
-											  41159,
-											  41160,
-											  41161
+											  (ushort)DEV.ID_PD5006P,
+											  (ushort)DEV.ID_PD5106P,
+											  (ushort)DEV.ID_PD5206P,
+											  (ushort)DEV.ID_PD5306P
 										  };
 
 
@@ -568,7 +568,7 @@ namespace interrupt
 			}
 
 			// PD5206P 汎用タイマをイールドする
-			if(m_devid == 41160) {
+			if(m_devid == (ushort)DEV.ID_PD5206P) {
 				if(!Pd5000pWrap.PD5000P.Dio_SetSmlOutTimer(m_hBoard, Pd5000pWrap.ENABLED.FALSE)) {
 					ErrProc("Dio_SetSmlOutTimer");
 				}
