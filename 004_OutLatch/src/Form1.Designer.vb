@@ -55,7 +55,7 @@ Partial Friend Class Form1
         Me.CmbBdName = New System.Windows.Forms.ComboBox
         Me.Label10 = New System.Windows.Forms.Label
         Me.Label9 = New System.Windows.Forms.Label
-        Me.LplOpenStatus = New System.Windows.Forms.Label
+        Me.LblOpenStatus = New System.Windows.Forms.Label
         Me.Frame5.SuspendLayout()
         Me.Frame4.SuspendLayout()
         Me.Frame1.SuspendLayout()
@@ -505,16 +505,16 @@ Partial Friend Class Form1
         Me.Label9.Text = "ボード名"
         Me.Label9.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
-        'LplOpenStatus
+        'LblOpenStatus
         '
-        Me.LplOpenStatus.BackColor = System.Drawing.SystemColors.Control
-        Me.LplOpenStatus.Cursor = System.Windows.Forms.Cursors.Default
-        Me.LplOpenStatus.ForeColor = System.Drawing.Color.Red
-        Me.LplOpenStatus.Location = New System.Drawing.Point(16, 80)
-        Me.LplOpenStatus.Name = "LplOpenStatus"
-        Me.LplOpenStatus.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.LplOpenStatus.Size = New System.Drawing.Size(369, 25)
-        Me.LplOpenStatus.TabIndex = 4
+        Me.LblOpenStatus.BackColor = System.Drawing.SystemColors.Control
+        Me.LblOpenStatus.Cursor = System.Windows.Forms.Cursors.Default
+        Me.LblOpenStatus.ForeColor = System.Drawing.Color.Red
+        Me.LblOpenStatus.Location = New System.Drawing.Point(16, 80)
+        Me.LblOpenStatus.Name = "LblOpenStatus"
+        Me.LblOpenStatus.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.LblOpenStatus.Size = New System.Drawing.Size(369, 25)
+        Me.LblOpenStatus.TabIndex = 4
         '
         'Form1
         '
@@ -530,7 +530,7 @@ Partial Friend Class Form1
         Me.Controls.Add(Me.CmbBdName)
         Me.Controls.Add(Me.Label10)
         Me.Controls.Add(Me.Label9)
-        Me.Controls.Add(Me.LplOpenStatus)
+        Me.Controls.Add(Me.LblOpenStatus)
         Me.Cursor = System.Windows.Forms.Cursors.Default
         Me.Location = New System.Drawing.Point(385, 192)
         Me.Name = "Form1"
@@ -577,7 +577,7 @@ Partial Friend Class Form1
 	Public WithEvents CmbBdName As System.Windows.Forms.ComboBox
 	Public WithEvents Label10 As System.Windows.Forms.Label
 	Public WithEvents Label9 As System.Windows.Forms.Label
-	Public WithEvents LplOpenStatus As System.Windows.Forms.Label
+	Public WithEvents LblOpenStatus As System.Windows.Forms.Label
     Public WithEvents RadioSlct4 As System.Windows.Forms.RadioButton
     Public WithEvents RadioSlct5 As System.Windows.Forms.RadioButton
 End Class

@@ -35,7 +35,7 @@ Partial Friend Class Form1
 	'=========================================================================
 	Private Sub Form1_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		
-		LplOpenStatus.Text = "ボードをオープンして下さい。"
+		LblOpenStatus.Text = "ボードをオープンして下さい。"
 		
 		CmbBdName.SelectedIndex = 3
 		CmbSwNo.SelectedIndex = 0
@@ -103,7 +103,7 @@ Partial Friend Class Form1
 		' success.
 		wRet = Dio_Open(wDeviceID, wSwitchNo, -1, wTmpHandle)
 		If (wRet <> 0) Then
-			LplOpenStatus.Text = "オープンしました。"
+			LblOpenStatus.Text = "オープンしました。"
 			
 			'PD5306Pの場合、全点出力にしておく
 			If wDeviceID = ID_PD5306P Then
@@ -115,7 +115,7 @@ Partial Friend Class Form1
 				Else
 					Call ErrProc("出力設定")
 					Call Dio_Close(wTmpHandle)
-					LplOpenStatus.Text = "オープンエラー"
+					LblOpenStatus.Text = "オープンエラー"
 					Exit Sub
 				End If
 			End If
@@ -198,7 +198,7 @@ Partial Friend Class Form1
 			End Select
 			
 		Else
-			LplOpenStatus.Text = "オープンエラー"
+			LblOpenStatus.Text = "オープンエラー"
 			
 			'エラー時のメッセージ表示
 			Call ErrProc("オープン")
@@ -244,7 +244,7 @@ Partial Friend Class Form1
 		' State is cleared only when the close succeeds. On failure the handle is kept, so Close
 		' can be tried again.
 		If wRet <> 0 Then
-			LplOpenStatus.Text = "クローズしました。"
+			LblOpenStatus.Text = "クローズしました。"
 			
 			'オープンやクローズをできるように
 			CmbBdName.Enabled = True
@@ -269,7 +269,7 @@ Partial Friend Class Form1
 			CmdOutWrite.Enabled = False '出力データ設定フレーム無効
 			
 		Else
-			LplOpenStatus.Text = "クローズエラー"
+			LblOpenStatus.Text = "クローズエラー"
 			
 			'エラー時のメッセージ表示
 			Call ErrProc("クローズ")

@@ -25,7 +25,7 @@ Public Class OutLatchTests
             For Each model As Integer In {3, 3, 0, 2}
                 f.CmbBdName.SelectedIndex = model
                 Dim boxes As List(Of String) = ui.Click(f.CmdOpen)
-                Assert.Equal("オープンしました。", f.LplOpenStatus.Text)
+                Assert.Equal("オープンしました。", f.LblOpenStatus.Text)
                 Select Case model
                     Case 3 : Assert.Equal("全64点を出力にしました", Assert.Single(boxes))
                     Case 0 : Assert.Contains("PD5006Pは入力64点の為", Assert.Single(boxes))
@@ -35,7 +35,7 @@ Public Class OutLatchTests
                 Assert.Equal(model = 2, CBool(f.CheckTimerOutLatch.Enabled))
                 Assert.Equal(model <> 0, CBool(f.CmdOutWrite.Enabled))
                 Assert.Empty(ui.Click(f.CmdClose))
-                Assert.Equal("クローズしました。", f.LplOpenStatus.Text)
+                Assert.Equal("クローズしました。", f.LblOpenStatus.Text)
                 Assert.False(f.CmdOutWrite.Enabled)
             Next
         End Using
