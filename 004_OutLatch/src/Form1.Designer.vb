@@ -24,7 +24,7 @@ Partial Friend Class Form1
         Me.Timer1 = New System.Windows.Forms.Timer(components)
         Me.Frame5 = New System.Windows.Forms.GroupBox
         Me.CmdOutLatchTimer = New System.Windows.Forms.Button
-        Me.CmdOutLach = New System.Windows.Forms.Button
+        Me.CmdOutLatch = New System.Windows.Forms.Button
         Me.Label1 = New System.Windows.Forms.Label
         Me.Label8 = New System.Windows.Forms.Label
         Me.Label7 = New System.Windows.Forms.Label
@@ -70,7 +70,7 @@ Partial Friend Class Form1
         '
         Me.Frame5.BackColor = System.Drawing.SystemColors.Control
         Me.Frame5.Controls.Add(Me.CmdOutLatchTimer)
-        Me.Frame5.Controls.Add(Me.CmdOutLach)
+        Me.Frame5.Controls.Add(Me.CmdOutLatch)
         Me.Frame5.Controls.Add(Me.Label1)
         Me.Frame5.Controls.Add(Me.Label8)
         Me.Frame5.Controls.Add(Me.Label7)
@@ -98,17 +98,17 @@ Partial Friend Class Form1
         Me.CmdOutLatchTimer.TabIndex = 23
         Me.CmdOutLatchTimer.Text = "タイマ１実行"
         '
-        'CmdOutLach
+        'CmdOutLatch
         '
-        Me.CmdOutLach.BackColor = System.Drawing.SystemColors.Control
-        Me.CmdOutLach.Cursor = System.Windows.Forms.Cursors.Default
-        Me.CmdOutLach.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.CmdOutLach.Location = New System.Drawing.Point(16, 24)
-        Me.CmdOutLach.Name = "CmdOutLach"
-        Me.CmdOutLach.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.CmdOutLach.Size = New System.Drawing.Size(145, 25)
-        Me.CmdOutLach.TabIndex = 22
-        Me.CmdOutLach.Text = "出力同時セット命令実行"
+        Me.CmdOutLatch.BackColor = System.Drawing.SystemColors.Control
+        Me.CmdOutLatch.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CmdOutLatch.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.CmdOutLatch.Location = New System.Drawing.Point(16, 24)
+        Me.CmdOutLatch.Name = "CmdOutLatch"
+        Me.CmdOutLatch.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.CmdOutLatch.Size = New System.Drawing.Size(145, 25)
+        Me.CmdOutLatch.TabIndex = 22
+        Me.CmdOutLatch.Text = "出力同時セット命令実行"
         '
         'Label1
         '
@@ -547,7 +547,7 @@ Partial Friend Class Form1
     End Sub
 	Public WithEvents Timer1 As System.Windows.Forms.Timer
 	Public WithEvents CmdOutLatchTimer As System.Windows.Forms.Button
-	Public WithEvents CmdOutLach As System.Windows.Forms.Button
+	Public WithEvents CmdOutLatch As System.Windows.Forms.Button
 	Public WithEvents Label1 As System.Windows.Forms.Label
 	Public WithEvents Label8 As System.Windows.Forms.Label
 	Public WithEvents Label7 As System.Windows.Forms.Label

@@ -57,7 +57,7 @@ Partial Friend Class Form1
 		
 		RadioSlct1.Checked = True
 		
-		CmdOutLach.Enabled = False
+		CmdOutLatch.Enabled = False
 		CmdOutLatchTimer.Enabled = False
 		CmdOutWrite.Enabled = False
 		
@@ -163,7 +163,7 @@ Partial Friend Class Form1
 				Case ID_PD5106P 'PD5106P
 					'外部ストローブ信号と命令による出力同時セット有効
 					CmdOutWrite.Enabled = True '出力データ設定フレーム有効
-					CmdOutLach.Enabled = True '出力同時セット実行フレーム有効
+					CmdOutLatch.Enabled = True '出力同時セット実行フレーム有効
 					CheckTimerOutLatch.Enabled = False 'タイマ１による出力同時セット有効チェックボックス無効
 					CmbTimer1.Enabled = False 'タイマ１コンボボックス無効
 					CmbTimer1Unit.Enabled = False 'タイマ１単位コンボボックス無効
@@ -173,7 +173,7 @@ Partial Friend Class Form1
 				Case ID_PD5306P 'PD5306P
 					'外部ストローブ信号と命令による出力同時セット有効
 					CmdOutWrite.Enabled = True '出力データ設定フレーム有効
-					CmdOutLach.Enabled = True '出力同時セット実行フレーム有効
+					CmdOutLatch.Enabled = True '出力同時セット実行フレーム有効
 					CheckTimerOutLatch.Enabled = False 'タイマ１による出力同時セット有効チェックボックス無効
 					CmbTimer1.Enabled = False 'タイマ１コンボボックス無効
 					CmbTimer1Unit.Enabled = False 'タイマ１単位コンボボックス無効
@@ -183,7 +183,7 @@ Partial Friend Class Form1
 				Case ID_PD5206P 'PD5206P
 					'外部ストローブ信号と命令による出力同時セット有効
 					CmdOutWrite.Enabled = True '出力データ設定フレーム有効
-					CmdOutLach.Enabled = True '出力同時セット実行フレーム有効
+					CmdOutLatch.Enabled = True '出力同時セット実行フレーム有効
 					CmdOutLatchTimer.Enabled = True 'タイマ１実行ボタン有効
 					CheckTimerOutLatch.Enabled = True 'タイマ１による出力同時セット有効チェックボックス有効
 					CmbTimer1.Enabled = True 'タイマ１コンボボックス有効
@@ -264,7 +264,7 @@ Partial Friend Class Form1
 			gBefRdTimer = 0
 			gBefRdTimerUnit = 0
 			
-			CmdOutLach.Enabled = False '出力同時セット実行フレーム無効
+			CmdOutLatch.Enabled = False '出力同時セット実行フレーム無効
 			CmdOutLatchTimer.Enabled = False 'タイマ１実行ボタン無効
 			CmdOutWrite.Enabled = False '出力データ設定フレーム無効
 			
@@ -284,7 +284,7 @@ Partial Friend Class Form1
 	'   返り値 　：
 	'
 	'=========================================================================
-	Private Sub CmdOutLach_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdOutLach.Click
+	Private Sub CmdOutLatch_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdOutLatch.Click
 		
 		Dim wRet As Integer
 		

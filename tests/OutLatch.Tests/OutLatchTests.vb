@@ -60,12 +60,12 @@ Public Class OutLatchTests
             f.CheckCmdOutLatch.Checked = True
             ui.Pump(250)
             Assert.Equal(Cleared, Write(ui, f.RadioSlct4, "PD5306P-0"))
-            Assert.Empty(ui.Click(f.CmdOutLach))
+            Assert.Empty(ui.Click(f.CmdOutLatch))
             Assert.Equal("55 55 55 55 55 55 55 55", Screen.Out("PD5306P-0"))
             Write(ui, f.RadioSlct5, "PD5306P-0")
             f.CheckCmdOutLatch.Checked = False
             ui.Pump(250)
-            Assert.Equal("OTSTB、命令による出力同時セットが、有効になっていません", Assert.Single(ui.Click(f.CmdOutLach)))
+            Assert.Equal("OTSTB、命令による出力同時セットが、有効になっていません", Assert.Single(ui.Click(f.CmdOutLatch)))
             Assert.Equal("55 55 55 55 55 55 55 55", Screen.Out("PD5306P-0"))
         End Using
     End Sub
