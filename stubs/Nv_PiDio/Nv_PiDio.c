@@ -454,16 +454,6 @@ int Dio_SetIntrptMode(int hBoard, uint32_t IntrptMode)
     return leave(1);
 }
 
-int Dio_In_1Bit(int hBoard, uint32_t SignalNo, uint32_t *ReadData)
-{
-    BOARD(hBoard);
-    if (SignalNo > 63) return leave(0);
-    uint8_t port[8];
-    read_ports(b, port);
-    *ReadData = (port[SignalNo / 8] >> (SignalNo % 8)) & 1;
-    return leave(1);
-}
-
 int Dio_In_nBit(int hBoard, uint32_t Cnt, const uint32_t *SignalNoArray, uint32_t *RdDataArray)
 {
     BOARD(hBoard);
@@ -475,6 +465,8 @@ int Dio_In_nBit(int hBoard, uint32_t Cnt, const uint32_t *SignalNoArray, uint32_
         RdDataArray[i] = (port[SignalNoArray[i] / 8] >> (SignalNoArray[i] % 8)) & 1;
     return leave(1);
 }
+
+int Dio_In_1Bit(int hBoard, uint32_t SignalNo, uint32_t *ReadData) { return Dio_In_nBit(hBoard, 1, &SignalNo, ReadData); }
 
 /* n ports from port[0] as one value, the lowest port in the lowest byte. */
 static uint32_t pack(const uint8_t *port, int n)
@@ -522,15 +514,6 @@ int Dio_In_nByte(int hBoard, uint32_t Cnt, const uint32_t *PortNoArray, uint32_t
     return leave(1);
 }
 
-int Dio_Out_1Bit(int hBoard, uint32_t SignalNo, uint32_t WriteData)
-{
-    BOARD(hBoard);
-    if (SignalNo > 63) return leave(0);
-    write_port(b, SignalNo / 8, WriteData ? 0xFF : 0, (uint8_t)(1 << (SignalNo % 8)));
-    written(b);
-    return leave(1);
-}
-
 int Dio_Out_nBit(int hBoard, uint32_t Cnt, const uint32_t *SignalNoArray, const uint32_t *WtDataArray)
 {
     BOARD(hBoard);
@@ -541,6 +524,8 @@ int Dio_Out_nBit(int hBoard, uint32_t Cnt, const uint32_t *SignalNoArray, const 
     written(b);
     return leave(1);
 }
+
+int Dio_Out_1Bit(int hBoard, uint32_t SignalNo, uint32_t WriteData) { return Dio_Out_nBit(hBoard, 1, &SignalNo, &WriteData); }
 
 /* Writes n ports from port p out of one value, the lowest port from the lowest byte. */
 static int write_bytes(int hBoard, uint32_t PortNo, int n, uint32_t WriteData)
@@ -583,11 +568,8 @@ int Dio_ReadIntrpt(int hBoard, uint32_t *IntrptData)
 int Dio_ReadInTransition(int hBoard, uint32_t *InTransiData1, uint32_t *InTransiData2)
 {
     BOARD(hBoard);
-    *InTransiData1 = *InTransiData2 = 0;
-    for (int p = 0; p < 4; p++) {
-        *InTransiData1 |= (uint32_t)b->trans[p] << (8 * p);
-        *InTransiData2 |= (uint32_t)b->trans[p + 4] << (8 * p);
-    }
+    *InTransiData1 = pack(b->trans, 4);
+    *InTransiData2 = pack(b->trans + 4, 4);
     return leave(1);
 }
 
